@@ -21,7 +21,7 @@ Friend Module Driver
     Friend Function Connected(Optional ByVal delayTX As String = "100") As frmMain
         Dim form As frmMain = Open()
         Find(form, "txtDelayTX").Text = delayTX
-        Item(form, "itemConnect").PerformClick()
+        Assert.Null(Answer(Sub() Item(form, "itemConnect").PerformClick()))
         Return form
     End Function
 

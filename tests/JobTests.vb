@@ -12,7 +12,7 @@ Public Class JobTests
         Dim ticker As New Timer With {.Interval = 200}
         AddHandler ticker.Tick,
             Sub()
-                Dim form As frmMain = Application.OpenForms.OfType(Of frmMain).FirstOrDefault()
+                Dim form As frmMain = Application.OpenForms.OfType(Of frmMain).LastOrDefault()
                 If form Is Nothing Then Return
                 ticker.Stop()
                 seen = String.Join("|", form.Text, Find(form, "cboPort").Items(0), Find(form, "cboPort").Text,
@@ -68,7 +68,7 @@ Public Class JobTests
             Find(form, "cboParity").SelectedItem = "Odd"
             Find(form, "cboFormat").SelectedItem = 7
             Find(form, "cboStopbit").SelectedItem = 2
-            Item(form, "itemConnect").PerformClick()
+            Assert.Null(Answer(Sub() Item(form, "itemConnect").PerformClick()))
 
             Dim line As IO.Ports.SerialPort = SerialPort(form)
             Assert.True(line.IsOpen)
@@ -165,6 +165,7 @@ Public Class JobTests
             Assert.False(Find(form, "btnOn").Enabled Or Find(form, "chkBox1").Enabled Or Item(form, "itemDisconnect").Enabled)
 
             Find(form, "btnOff").PerformClick()
+            Threading.Thread.Sleep(500)
             Dim after As Integer = ControllerLines().Length
             Threading.Thread.Sleep(500)
             Assert.Equal(after, ControllerLines().Length)

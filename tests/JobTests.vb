@@ -76,6 +76,11 @@ Public Class JobTests
             Assert.Equal("   Status: CONNECTED", Status(form, "lblStatus"))
             Assert.False(Find(form, "cboPort").Enabled Or Find(form, "txtDelayTX").Enabled Or Item(form, "itemLoadSettings").Enabled Or Item(form, "itemConnect").Enabled)
             Assert.True(Find(form, "chkBox8").Enabled And Find(form, "btnAllCentered").Enabled And Find(form, "btnLoad").Enabled And Find(form, "btnOn").Enabled)
+
+            Item(form, "itemDisconnect").PerformClick()
+            Assert.Null(Answer(Sub() Item(form, "itemConnect").PerformClick()))
+            Assert.True(line.IsOpen)
+            Assert.Equal("   Status: CONNECTED", Status(form, "lblStatus"))
         End Using
     End Sub
 

@@ -23,8 +23,12 @@ Partial Public Class frmMain
                 End If
             End While
             r.Close()
-            ' Fewer than seven lines in the file makes one of these indexes throw, after the
-            ' earlier fields have already been assigned. Lines beyond the seventh are ignored.
+            ' A file of fewer than seven lines changes none of the fields. Lines beyond the seventh
+            ' are ignored.
+            If items.Count < 7 Then
+                MsgBox("Data reading error", vbCritical)
+                Exit Sub
+            End If
             cboPort.Text = items(0)
             cboBaudrate.Text = items(1)
             cboParity.Text = items(2)

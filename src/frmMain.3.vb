@@ -160,17 +160,17 @@ Partial Public Class frmMain
             Loop Until ReadLine Is Nothing
             FileReader.Close()
 
-            'Retrieve parameter values from file and store into slider values
-            Slider1.Value = Val(Values_Array.Item(0))
-            Slider2.Value = Val(Values_Array.Item(1))
-            Slider3.Value = Val(Values_Array.Item(2))
-            Slider4.Value = Val(Values_Array.Item(3))
-            Slider5.Value = Val(Values_Array.Item(4))
-            Slider6.Value = Val(Values_Array.Item(5))
-            Slider7.Value = Val(Values_Array.Item(6))
-            Slider8.Value = Val(Values_Array.Item(7))
-
             Try
+                'Retrieve parameter values from file and store into slider values
+                Slider1.Value = Val(Values_Array.Item(0))
+                Slider2.Value = Val(Values_Array.Item(1))
+                Slider3.Value = Val(Values_Array.Item(2))
+                Slider4.Value = Val(Values_Array.Item(3))
+                Slider5.Value = Val(Values_Array.Item(4))
+                Slider6.Value = Val(Values_Array.Item(5))
+                Slider7.Value = Val(Values_Array.Item(6))
+                Slider8.Value = Val(Values_Array.Item(7))
+
                 rtbDisplay.Clear()
                 With rtbDisplay
                     .SelectionColor = Color.DimGray

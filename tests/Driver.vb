@@ -79,9 +79,9 @@ Friend Module Driver
     End Function
 
     ''' <summary>
-    ''' Answers the next modal window while action runs, as a user would: types fileName into a
-    ''' file dialog and presses Save or Open, or reads a message box and closes it. Returns the
-    ''' message box's text.
+    ''' Answers the modal windows while action runs, as a user would: types fileName into a file
+    ''' dialog and presses Save or Open, until a message box opens, which it reads and closes.
+    ''' Returns the message box's text.
     ''' </summary>
     Friend Function Answer(ByVal action As Action, Optional ByVal fileName As String = Nothing) As String
         Dim message As String = Nothing
@@ -90,9 +90,9 @@ Friend Module Driver
             Sub()
                 Dim dialog As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) Not TypeOf f Is frmMain)
                 If dialog Is Nothing Then Return
-                ticker.Stop()
                 Dim textField As FieldInfo = dialog.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                 If textField IsNot Nothing Then
+                    ticker.Stop()
                     message = textField.GetValue(dialog)
                     dialog.Close()
                 Else

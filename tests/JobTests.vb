@@ -158,6 +158,9 @@ Public Class JobTests
             Assert.Equal({25, 24, 23, 22, 21, 20, 19, 18}, Sliders(form))
             Assert.Equal(Enumerable.Range(1, 8).Reverse().Select(Function(i) "servo " & i & " pulse " & (26 - i)), printed)
             Assert.StartsWith("...moving all servos to last configuration saved", Find(form, "rtbDisplay").Text)
+
+            File.WriteAllLines(fileName, {"25", "24"})
+            Assert.Equal("Data reading error", Answer(Sub() Find(form, "btnLoad").PerformClick(), fileName))
         End Using
     End Sub
 

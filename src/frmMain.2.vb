@@ -52,12 +52,17 @@ Partial Public Class frmMain
         settings(6) = txtDelayRX.Text
         Dim myOpenDialog As New System.Windows.Forms.SaveFileDialog
         If myOpenDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
-            Dim w As StreamWriter = New StreamWriter(myOpenDialog.FileName)
-            ' Writes one value per line, in the order Load_Settings expects.
-            For i As Integer = 0 To settings.Length - 1
-                w.WriteLine(settings(i))
-            Next
-            w.Close()
+            Try
+                Using w As StreamWriter = New StreamWriter(myOpenDialog.FileName)
+                    ' Writes one value per line, in the order Load_Settings expects.
+                    For i As Integer = 0 To settings.Length - 1
+                        w.WriteLine(settings(i))
+                    Next
+                    w.Close()
+                End Using
+            Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Critical)
+            End Try
         End If
     End Sub
 

@@ -123,18 +123,23 @@ Partial Public Class frmMain
         Dim SaveFileBox As New SaveFileDialog
         If SaveFileBox.ShowDialog = Windows.Forms.DialogResult.OK Then
 
-            Dim SaveValues As New StreamWriter(SaveFileBox.FileName)
-            Dim i As Integer
+            Try
+                Using SaveValues As New StreamWriter(SaveFileBox.FileName)
+                    Dim i As Integer
 
-            ' One value per line, Slider1 first. Load_Servos_Configuration reads them back by this
-            ' same order.
-            For i = 0 To Values_Array.Length - 1
-                'Write the values
-                SaveValues.WriteLine(Values_Array(i))
-            Next
+                    ' One value per line, Slider1 first. Load_Servos_Configuration reads them back by this
+                    ' same order.
+                    For i = 0 To Values_Array.Length - 1
+                        'Write the values
+                        SaveValues.WriteLine(Values_Array(i))
+                    Next
 
-            'Close the stream handle
-            SaveValues.Close()
+                    'Close the stream handle
+                    SaveValues.Close()
+                End Using
+            Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Critical)
+            End Try
         End If
     End Sub
 

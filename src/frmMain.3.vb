@@ -417,10 +417,10 @@ Partial Public Class frmMain
     Private Sub btnOff_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOff.Click
         Dim Cur_Control As Control
 
-        ' Queued output is dropped first, so the positions sent below are not held behind earlier
-        ' writes.
-        SerialPort1.DiscardOutBuffer()
+        ' The loop thread is stopped first and its queued output dropped after, so the positions
+        ' sent below are not held behind earlier writes.
         ExtThread.Abort()
+        SerialPort1.DiscardOutBuffer()
         'Send the current slider positions to the servos
         For Each Cur_Control In Me.boxController.Controls
             'Proceed only trackbar controls
@@ -547,6 +547,8 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub frmMain_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        ' A running servo loop is stopped as Off stops it, so it does not outlive the window.
+        If btnOff.Enabled Then ExtThread.Abort()
         'If user terminate program, close serial port before killing the program
         If SerialPort1.IsOpen = True Then
             ' Unsent output is dropped, so closing the form does not push pending servo commands

@@ -90,8 +90,10 @@ Partial Public Class frmMain
     'delay function to ease synchronization
     Private Sub Delay()
         Timer1.Enabled = True
-        Timer1.Interval = Val(txtDelayTX.Text)
+        ' A timer takes no interval below 1 ms, so an empty or zero TX delay sets 1.
+        Timer1.Interval = Math.Max(1, Val(txtDelayTX.Text))
         Timer1.Start()
+        Thread.Sleep(Val(txtDelayTX.Text))
         ' Runs queued window messages once, so button clicks get through between passes over the
         ' sliders.
         Application.DoEvents()

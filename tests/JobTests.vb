@@ -180,17 +180,15 @@ Public Class JobTests
             Assert.StartsWith("...loop stopped", Find(form, "rtbDisplay").Text)
             Assert.True(Find(form, "btnOn").Enabled And Find(form, "chkBox1").Enabled And Item(form, "itemDisconnect").Enabled)
             Assert.False(Find(form, "btnOff").Enabled)
-
-            ' An empty TX delay, then the window closed while the loop runs.
-            Item(form, "itemDisconnect").PerformClick()
-            Find(form, "txtDelayTX").Text = ""
-            Assert.Null(Answer(Sub() Item(form, "itemConnect").PerformClick()))
-            Assert.True(ControllerPrints(32, Sub() Find(form, "btnOn").PerformClick()).Length >= 32)
-            Dim loopThread As Threading.Thread = GetType(frmMain).GetField("ExtThread", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form)
-            Item(form, "itemExit").PerformClick()
-            WaitFor(Function() Not loopThread.IsAlive)
-            Assert.False(loopThread.IsAlive)
         End Using
+
+        ' An empty TX delay, then the window closed while the loop runs.
+        Dim emptyDelay As frmMain = Connected("")
+        Assert.True(ControllerPrints(32, Sub() Find(emptyDelay, "btnOn").PerformClick()).Length >= 32)
+        Dim loopThread As Threading.Thread = GetType(frmMain).GetField("ExtThread", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(emptyDelay)
+        Item(emptyDelay, "itemExit").PerformClick()
+        WaitFor(Function() Not loopThread.IsAlive)
+        Assert.False(loopThread.IsAlive)
     End Sub
 
     <Fact>

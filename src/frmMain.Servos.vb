@@ -1,6 +1,5 @@
 Imports System.IO
 Imports System.Threading
-Imports WindowsApplication1.frmMain
 
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
@@ -47,7 +46,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub ItemClearBuffers_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles itemClearBuffers.Click
+    Private Sub itemClearBuffers_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles itemClearBuffers.Click
         txtIndex.Clear()
         txtPulse.Clear()
         rtbDisplay.Clear()

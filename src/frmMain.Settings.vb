@@ -258,12 +258,12 @@ Partial Public Class frmMain
     'This will close the RS232 port if it is opened and close the application
     ''''''''''''''''''''''''''''''''''''''''''
     Private Sub itemExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles itemExit.Click
-        If (Serialport1.IsOpen) Then
+        If (SerialPort1.IsOpen) Then
             ' Both buffers are discarded before Close, so bytes still waiting to be sent are
             ' dropped, not flushed.
-            Serialport1.DiscardOutBuffer()
-            Serialport1.DiscardInBuffer()
-            Serialport1.Close()
+            SerialPort1.DiscardOutBuffer()
+            SerialPort1.DiscardInBuffer()
+            SerialPort1.Close()
         End If
         ' Runs whether or not the port was open.
         Me.Close()

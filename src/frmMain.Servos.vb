@@ -79,7 +79,7 @@ Partial Public Class frmMain
             For Each Cur_Control In Me.boxController.Controls
                 'Proceed only trackbar controls
                 If TypeOf Cur_Control Is TrackBar Then
-                    DirectCast(Cur_Control, TrackBar).Value = value
+                    DirectCast(Cur_Control, TrackBar).Value = Center_Pulse
                     ' The Tag goes first as the index, then the pulse, so each pair arrives in
                     ' order. With the default TX delay of 100 ms each servo takes 200 ms, so all
                     ' eight block the form for about 1.6 s.
@@ -90,7 +90,7 @@ Partial Public Class frmMain
                     ' forever.
                     Thread.Sleep(Val(txtDelayTX.Text))
 
-                    RS232_SendData_Int(value)
+                    RS232_SendData_Int(Center_Pulse)
 
                     Thread.Sleep(Val(txtDelayTX.Text))
 

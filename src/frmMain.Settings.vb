@@ -82,7 +82,7 @@ Partial Public Class frmMain
         ' txtPulse.Text is converted to a number implicitly, so non-numeric text throws here.
         ' Worked values: pulse 10 gives (15 - 10) * 9 = 45 (Right), 15 gives 0 (Center), 20 gives
         ' -45 (Left).
-        Servo_pos = (15 - txtPulse.Text) * 9
+        Servo_pos = (Center_Pulse - txtPulse.Text) * 9
         lblPosition.Text = "    Servo " & Index & " position = " & Servo_pos & "°"
 
         ' Positive positions are shown as Right, zero as Center and negative as Left.

@@ -65,11 +65,7 @@ Partial Public Class frmMain
     Dim Index As Integer 'Servo index
     Dim Pulse As Integer 'Pulse width
     Dim Servo_pos As Integer
-    ''' <summary>
-    ''' Inside any property Set block in this class, the implicit parameter Value hides this field,
-    ''' because Visual Basic names are not case-sensitive. Refer to the field as Me.value there.
-    ''' </summary>
-    Dim value As Integer = 15
+    Dim Center_Pulse As Integer = 15 'Pulse width of the central position
     ''' <summary>
     ''' Code running on this thread follows the same rule. Controls may only be read or changed from
     ''' the thread that created the form.

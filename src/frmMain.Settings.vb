@@ -50,10 +50,10 @@ Partial Public Class frmMain
         settings(4) = cboStopbit.Text
         settings(5) = txtDelayTX.Text
         settings(6) = txtDelayRX.Text
-        Dim myOpenDialog As New System.Windows.Forms.SaveFileDialog
-        If myOpenDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
+        Dim mySaveDialog As New System.Windows.Forms.SaveFileDialog
+        If mySaveDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
             Try
-                Using w As StreamWriter = New StreamWriter(myOpenDialog.FileName)
+                Using w As StreamWriter = New StreamWriter(mySaveDialog.FileName)
                     ' Writes one value per line, in the order Load_Settings expects.
                     For i As Integer = 0 To settings.Length - 1
                         w.WriteLine(settings(i))

@@ -72,7 +72,7 @@ Partial Public Class frmMain
             rtbDisplay.Clear()
             With rtbDisplay
                 .SelectionColor = Color.DimGray
-                .AppendText("...moving all servos to central position  " & Chr(13) & Chr(13))
+                .AppendText("...moving all servos to central position  " & vbCr & vbCr)
                 .ScrollToCaret()
             End With
 
@@ -178,7 +178,7 @@ Partial Public Class frmMain
                 rtbDisplay.Clear()
                 With rtbDisplay
                     .SelectionColor = Color.DimGray
-                    .AppendText("...moving all servos to last configuration saved" & Chr(13) & Chr(13))
+                    .AppendText("...moving all servos to last configuration saved" & vbCr & vbCr)
                     .ScrollToCaret()
                 End With
                 For Each Cur_Control In Me.boxController.Controls
@@ -224,7 +224,7 @@ Partial Public Class frmMain
 
         With rtbDisplay
             .SelectionColor = Color.Black
-            .AppendText("TX : " & Chr(9) & Index & "  " & Pulse & Chr(13))
+            .AppendText("TX : " & vbTab & Index & "  " & Pulse & vbCr)
             .ScrollToCaret()
         End With
 
@@ -246,7 +246,7 @@ Partial Public Class frmMain
 
         With rtbDisplay
             .SelectionColor = Color.Black
-            .AppendText("TX : " & Chr(9) & Index & "  " & Pulse & Chr(13))
+            .AppendText("TX : " & vbTab & Index & "  " & Pulse & vbCr)
             .ScrollToCaret()
         End With
 
@@ -268,7 +268,7 @@ Partial Public Class frmMain
 
         With rtbDisplay
             .SelectionColor = Color.Black
-            .AppendText("TX : " & Chr(9) & Index & "  " & Pulse & Chr(13))
+            .AppendText("TX : " & vbTab & Index & "  " & Pulse & vbCr)
             .ScrollToCaret()
         End With
 
@@ -290,7 +290,7 @@ Partial Public Class frmMain
 
         With rtbDisplay
             .SelectionColor = Color.Black
-            .AppendText("TX : " & Chr(9) & Index & "  " & Pulse & Chr(13))
+            .AppendText("TX : " & vbTab & Index & "  " & Pulse & vbCr)
             .ScrollToCaret()
         End With
 
@@ -312,7 +312,7 @@ Partial Public Class frmMain
 
         With rtbDisplay
             .SelectionColor = Color.Black
-            .AppendText("TX : " & Chr(9) & Index & "  " & Pulse & Chr(13))
+            .AppendText("TX : " & vbTab & Index & "  " & Pulse & vbCr)
             .ScrollToCaret()
         End With
 
@@ -334,7 +334,7 @@ Partial Public Class frmMain
 
         With rtbDisplay
             .SelectionColor = Color.Black
-            .AppendText("TX : " & Chr(9) & Index & "  " & Pulse & Chr(13))
+            .AppendText("TX : " & vbTab & Index & "  " & Pulse & vbCr)
             .ScrollToCaret()
         End With
 
@@ -356,7 +356,7 @@ Partial Public Class frmMain
 
         With rtbDisplay
             .SelectionColor = Color.Black
-            .AppendText("TX : " & Chr(9) & Index & "  " & Pulse & Chr(13))
+            .AppendText("TX : " & vbTab & Index & "  " & Pulse & vbCr)
             .ScrollToCaret()
         End With
 
@@ -378,7 +378,7 @@ Partial Public Class frmMain
 
         With rtbDisplay
             .SelectionColor = Color.Black
-            .AppendText("TX : " & Chr(9) & Index & "  " & Pulse & Chr(13))
+            .AppendText("TX : " & vbTab & Index & "  " & Pulse & vbCr)
             .ScrollToCaret()
         End With
 
@@ -454,7 +454,7 @@ Partial Public Class frmMain
         rtbDisplay.Clear()
         With rtbDisplay
             .SelectionColor = Color.DimGray
-            .AppendText("...loop stopped" & Chr(13) & Chr(13))
+            .AppendText("...loop stopped" & vbCr & vbCr)
             .ScrollToCaret()
         End With
 

@@ -201,8 +201,6 @@ Partial Public Class frmMain
             Catch ex As Exception
                 MsgBox("Data reading error", vbCritical)
             End Try
-        Else
-
         End If
     End Sub
 

@@ -66,11 +66,7 @@ Partial Public Class frmMain
     Dim Pulse As Integer 'Pulse width
     Dim Servo_pos As Integer
     Dim Center_Pulse As Integer = 15 'Pulse width of the central position
-    ''' <summary>
-    ''' Code running on this thread follows the same rule. Controls may only be read or changed from
-    ''' the thread that created the form.
-    ''' </summary>
-    Dim ExtThread As Thread
+    Dim ExtThread As Thread 'Runs Servos_Loop_On while the loop is on
 
     ''' <summary>
     ''' InitializeComponent creates every control and wires the Handles clauses. Until it returns,

@@ -49,7 +49,7 @@ Partial Public Class frmMain
     Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
 
     'Initialize variables
-    Private comm As Array 'Setting array
+    Private comm As Array 'Serial port names
     ''' <summary>
     ''' These names match members of Parity but do not collide with them. The enum members are
     ''' reached only as Parity.None, Parity.Even and so on, while a bare None in this class means
